@@ -1,0 +1,23 @@
+'------------------------------------------------------------------------------
+' The application framework's start, as set in Application.myapp.
+'------------------------------------------------------------------------------
+Namespace My
+
+    'MainForm: frmMain; ShutdownMode: AfterMainFormCloses; SaveMySettingsOnExit: True
+    Partial Friend Class MyApplication
+
+        <Global.System.Diagnostics.DebuggerStepThrough()> _
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.IsSingleInstance = False
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerStepThrough()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.photopage.frmMain
+        End Sub
+    End Class
+End Namespace
