@@ -38,7 +38,7 @@ Public Class frmMain
             .Filter = "Photos (*.jpg)|*.jpg|All files (*.*)|*.*"
             .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyPictures
             .Multiselect = True
-            .ShowDialog()
+            If .ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
             Dim selectedFile As FileInfo
 
@@ -103,8 +103,8 @@ Public Class frmMain
         prgProgress.Minimum = 0
         prgProgress.Step = 1
         ' One step comes after the head, one per checked photo and one after the file is written;
-        ' e.g. 5 listed photos give a Maximum of 8.
-        prgProgress.Maximum = clbPhotos.Items.Count + 3
+        ' e.g. 5 checked photos give a Maximum of 7.
+        prgProgress.Maximum = clbPhotos.CheckedItems.Count + 2
 
         'Gets the directory to write to, and sets up the picture folder and name
         dirname = fileselected.DirectoryName + "\" + fileselected.Name.Replace(fileselected.Extension, "") + "_files"
@@ -128,16 +128,14 @@ Public Class frmMain
 
         prgProgress.PerformStep()
 
-        For Each selected As String In clbPhotos.CheckedItems
-            ' The checked text is mapped back to its row to find the full path in the hidden list.
-            selectedfile = lstfilenames.Items(clbPhotos.items.indexof(selected))
+        For Each checkedindex As Integer In clbPhotos.CheckedIndices
+            ' The checked row's index finds its full path in the hidden list.
+            selectedfile = lstfilenames.Items(checkedindex)
             ' Numbering counts checked photos only, so copies are named photo1.jpg, photo2.jpg and
             ' so on in list order.
             picturepath = dirname + "\photo" + picturecount.ToString + ".jpg"
             newpicture = New FileInfo(picturepath)
-            ' Without the overwrite flag this throws if the target already exists, and
-            ' btnCreate_Click then shows its error message.
-            My.Computer.FileSystem.CopyFile(selectedfile, picturepath)
+            My.Computer.FileSystem.CopyFile(selectedfile, picturepath, True)
 
             html = html + "<a title='Click to see a larger picture' href='" + submapname + "/" + newpicture.Name + "'><img alt='Image not found.' src='" + submapname + "/" + newpicture.Name + "' /></a>"
             picturecount += 1
