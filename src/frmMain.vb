@@ -59,7 +59,10 @@ Public Class frmMain
     Private Sub clbPhotos_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clbPhotos.SelectedIndexChanged
         'Preview the image
         If clbPhotos.SelectedIndex <> -1 Then
+            ' The previous photo is released once the new one shows.
+            Dim previous As Image = picPreview.BackgroundImage
             picPreview.BackgroundImage = Image.FromFile(lstfilenames.Items(clbPhotos.SelectedIndex))
+            If previous IsNot Nothing Then previous.Dispose()
         End If
     End Sub
 
@@ -70,9 +73,9 @@ Public Class frmMain
                 .Filter = "Webpage (*.htm)|*.htm|All files (*.*)|*.*"
 
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Dim somefile As New System.IO.StreamWriter(.FileName)
-                    somefile.Write(CreateHtml(.FileName))
-                    somefile.Close()
+                    Using somefile As New System.IO.StreamWriter(.FileName)
+                        somefile.Write(CreateHtml(.FileName))
+                    End Using
                     prgProgress.PerformStep()
                 Else : Exit Sub
                 End If
