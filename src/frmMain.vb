@@ -73,8 +73,8 @@ Public Class frmMain
                 .Filter = "Webpage (*.htm)|*.htm|All files (*.*)|*.*"
 
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Using somefile As New System.IO.StreamWriter(.FileName)
-                        somefile.Write(CreateHtml(.FileName))
+                    Using pagewriter As New System.IO.StreamWriter(.FileName)
+                        pagewriter.Write(CreateHtml(.FileName))
                     End Using
                     prgProgress.PerformStep()
                 Else : Exit Sub
@@ -96,7 +96,7 @@ Public Class frmMain
         Dim html As String = ""
         Dim newpicture As FileInfo
         Dim selectedfile As String
-        Dim fileselected As New FileInfo(location)
+        Dim pagefile As New FileInfo(location)
         Dim dirname As String = ""
         Dim submapname As String = ""
         Dim picturecount As Integer = 1 'Because file names look like photo1.jpg, photo2.jpg etc.
@@ -110,10 +110,10 @@ Public Class frmMain
         prgProgress.Maximum = clbPhotos.CheckedItems.Count + 2
 
         'Gets the directory to write to, and sets up the picture folder and name
-        dirname = fileselected.DirectoryName + "\" + fileselected.Name.Replace(fileselected.Extension, "") + "_files"
+        dirname = pagefile.DirectoryName + "\" + pagefile.Name.Replace(pagefile.Extension, "") + "_files"
         ' Relative folder name used in the links, e.g. "gallery.htm" gives "gallery_files", so the
         ' page and this folder must stay side by side.
-        submapname = fileselected.Name.Replace(fileselected.Extension, "") + "_files"
+        submapname = pagefile.Name.Replace(pagefile.Extension, "") + "_files"
         'Create the pictures folder
         My.Computer.FileSystem.CreateDirectory(dirname)
         htmlmiddle += "<style type='text/css'>"
